@@ -599,6 +599,10 @@ namespace CrystalPrintControlLib
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType = MethodCodeType.Runtime)]
         [DispId(27)]
         public virtual extern System.Array GetAvailableBinNames([In()][MarshalAs(UnmanagedType.BStr)] string pPrinterName);
+
+        public virtual extern event CrystalPrintControlLib._ICrystalPrintControlEvents_FinishedEventHandler Finished;
+
+        public virtual extern event CrystalPrintControlLib._ICrystalPrintControlEvents_PrintingProgressEventHandler PrintingProgress;
     }
 
     [Guid("D09336CC-C2B5-441A-AD9A-0D6301D8AECF")]

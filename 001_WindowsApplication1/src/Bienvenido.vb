@@ -1,0 +1,3 @@
+Public Class Bienvenido
+
+End Class
