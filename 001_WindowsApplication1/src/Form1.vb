@@ -1,7 +1,7 @@
 Public Class Form1
 
     Private Sub cmd_ing_Click(sender As System.Object, e As System.EventArgs) Handles cmd_ing.Click
-        If txt_usu.Text = "administrador" And txt_con.Text = "selmeria" Then
+        If txt_usu.Text = ConfigurationManager.AppSettings("Usuario") And txt_con.Text = ConfigurationManager.AppSettings("Contrasena") Then
             ' Non-modal, so this login form stays open.
             Bienvenido.Show()
         Else

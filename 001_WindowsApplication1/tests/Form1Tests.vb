@@ -54,6 +54,33 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' The account is the one in the program's config file: a copy with another password is given
+    ' to a new application domain, as a changed config file is read when the program starts.
+    <Fact>
+    Public Sub TheAccountIsTheOneInTheConfigFile()
+        Dim file = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(file, IO.File.ReadAllText(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile).Replace("selmeria", "otra"))
+        Dim domain = AppDomain.CreateDomain("otra", Nothing, New AppDomainSetup With {.ApplicationBase = AppDomain.CurrentDomain.BaseDirectory, .ConfigurationFile = file})
+        Try
+            domain.DoCallBack(AddressOf LogInWithOtra)
+            Assert.Null(domain.GetData("refused"))
+            Assert.Equal(1, domain.GetData("welcome"))
+        Finally
+            AppDomain.Unload(domain)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    Private Shared Sub LogInWithOtra()
+        Using login As New Form1
+            login.Show()
+            login.Controls("txt_usu").Text = "administrador"
+            login.Controls("txt_con").Text = "otra"
+            AppDomain.CurrentDomain.SetData("refused", Answer(login, "cmd_ing", "OK"))
+            AppDomain.CurrentDomain.SetData("welcome", Application.OpenForms.OfType(Of Bienvenido)().Count())
+        End Using
+    End Sub
+
     <Fact>
     Public Sub WrongPasswordIsRefusedAndEmptiesBothFields()
         Using login As New Form1
