@@ -31,11 +31,8 @@ namespace CrystalPrintControlLib
         /// </summary>
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pointRetVal = null;
             System.Guid tmpGUID = new System.Guid(new byte[] { 183, 200, 244, 200, 82, 199, 100, 77, 161, 90, 104, 78, 233, 114, 29, 57 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpGUID, out pointRetVal);
-
-            this.m_ConnectionPoint = pointRetVal;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpGUID, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new ArrayList();
         }
 
@@ -98,11 +95,8 @@ namespace CrystalPrintControlLib
         private System.Runtime.InteropServices.ComTypes.IConnectionPoint m_ConnectionPoint;
         private void Init()
         {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint pointRetVal = null;
             System.Guid tmpGUID = new System.Guid(new byte[] { 110, 32, 122, 233, 214, 96, 165, 68, 190, 57, 254, 126, 223, 227, 55, 68 });
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpGUID, out pointRetVal);
-
-            this.m_ConnectionPoint = pointRetVal;
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmpGUID, out this.m_ConnectionPoint);
             this.m_aEventSinkHelpers = new ArrayList();
         }
 
@@ -115,7 +109,6 @@ namespace CrystalPrintControlLib
             add
             {
                 CrystalPrintControlLib._ICrystalPrintControlEvents_SinkHelper sinkHelper;
-                int dwCookie;
                 lock (this)
                 {
                     // The connection point is looked up lazily on the first subscription and again
@@ -125,11 +118,9 @@ namespace CrystalPrintControlLib
                         this.Init();
                     }
                     sinkHelper = new CrystalPrintControlLib._ICrystalPrintControlEvents_SinkHelper();
-                    dwCookie = 0;
                     // Advise must succeed before the helper is stored. If it throws, nothing is
                     // added, so remove never calls Unadvise with a cookie that was never issued.
-                    this.m_ConnectionPoint.Advise(sinkHelper, out dwCookie);
-                    sinkHelper.m_dwCookie = dwCookie;
+                    this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                     // Only the delegate for this event is set. The helper still receives
                     // PrintingProgress callbacks but ignores them because that delegate stays
                     // null.
@@ -188,7 +179,6 @@ namespace CrystalPrintControlLib
             add
             {
                 CrystalPrintControlLib._ICrystalPrintControlEvents_SinkHelper sinkHelper;
-                int dwCookie;
                 lock (this)
                 {
                     if ((this.m_ConnectionPoint == null))
@@ -196,9 +186,7 @@ namespace CrystalPrintControlLib
                         this.Init();
                     }
                     sinkHelper = new CrystalPrintControlLib._ICrystalPrintControlEvents_SinkHelper();
-                    dwCookie = 0;
-                    this.m_ConnectionPoint.Advise(sinkHelper, out dwCookie);
-                    sinkHelper.m_dwCookie = dwCookie;
+                    this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                     sinkHelper.m_PrintingProgressDelegate = value;
                     this.m_aEventSinkHelpers.Add(sinkHelper);
                 }
