@@ -6,11 +6,11 @@ namespace CrystalPrintControlLib
     using System.Runtime.CompilerServices;
 
     /// <summary>
-    /// TypeLibType 4160 marks a dual, dispatchable interface, so members can be reached through the
+    /// TypeLibType marks a dual, dispatchable interface, so members can be reached through the
     /// vtable or IDispatch. Vtable order must match the type library exactly: reordering, adding or
     /// removing members here shifts every later slot.
     /// </summary>
-    [TypeLibType(4160)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
     [Guid("FD51A713-3F89-11D3-A682-000000000000")]
     [ComImport]
     public interface ISCRConnectionInfo
@@ -45,39 +45,39 @@ namespace CrystalPrintControlLib
         [DispId(8)]
         int DBConnHandler { [DispId(8)][MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)][DispId(8)][param: In] set; }
         /// <summary>
-        /// The reserved members hold vtable slots and are hidden from browsers (TypeLibFunc 0x40).
+        /// The reserved members hold vtable slots and are hidden from browsers.
         /// They must stay in place and in this order even though nothing calls them, or the members
         /// before them bind to the wrong slots.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6002000f)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved8();
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(0x60020010)]
         void reserved7();
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020011)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved6();
         [DispId(0x60020012)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved5();
         [DispId(0x60020013)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved4();
         [DispId(0x60020014)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved3();
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(0x60020015)]
         void reserved2();
         [DispId(0x60020016)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved1();
     }
 }

@@ -12,7 +12,7 @@ namespace CrystalPrintControlLib
     /// </summary>
     [Guid("DEB61295-CFB9-11D3-9DD9-00902741EE80")]
     [ComImport]
-    [TypeLibType(4160)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
     public interface ISCRConnectionInfos : IEnumerable
     {
         [DispId(0x3e9)]
@@ -34,7 +34,7 @@ namespace CrystalPrintControlLib
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(-4)]
         [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         IEnumerator GetEnumerator();
         /// <summary>
         /// DispId 0 makes this the default member, so late-bound callers that index the object

@@ -13,7 +13,7 @@ namespace CrystalPrintControlLib
     /// </summary>
     [Guid("86ACA0B9-3E06-11D3-9169-00902741EE7C")]
     [ComImport]
-    [TypeLibType(4160)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
     public interface ISCRField
     {
         [DispId(0x3e9)]
@@ -36,13 +36,13 @@ namespace CrystalPrintControlLib
         /// </summary>
         [DispId(0x60020006)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved12();
-        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020007), TypeLibFunc(0x40)]
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020007), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved11();
-        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020008), TypeLibFunc(0x40)]
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020008), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved10();
-        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020009), TypeLibFunc(0x40)]
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020009), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved9();
         [DispId(6)]
         CrFieldValueTypeEnum Type { [MethodImpl(MethodImplOptions.InternalCall), DispId(6)] get; [DispId(6)][MethodImpl(MethodImplOptions.InternalCall)][param: In] set; }
@@ -88,28 +88,28 @@ namespace CrystalPrintControlLib
         /// getter and setter order must stay as declared.
         /// </summary>
         [DispId(18)]
-        ISCRPropertyBag Attributes { [TypeLibFunc(0x40), MethodImpl(MethodImplOptions.InternalCall), DispId(18)][return: MarshalAs(UnmanagedType.Interface)] get; [TypeLibFunc(0x40), DispId(18)][MethodImpl(MethodImplOptions.InternalCall)][param: In, MarshalAs(UnmanagedType.Interface)] set; }
+        ISCRPropertyBag Attributes { [TypeLibFunc(TypeLibFuncFlags.FHidden), MethodImpl(MethodImplOptions.InternalCall), DispId(18)][return: MarshalAs(UnmanagedType.Interface)] get; [TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(18)][MethodImpl(MethodImplOptions.InternalCall)][param: In, MarshalAs(UnmanagedType.Interface)] set; }
         [DispId(19)]
-        int UseCount { [DispId(19)][TypeLibFunc(0x40)][MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(19)][MethodImpl(MethodImplOptions.InternalCall)][TypeLibFunc(0x40)][param: In] set; }
-        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6002001c), TypeLibFunc(0x40)]
+        int UseCount { [DispId(19)][TypeLibFunc(TypeLibFuncFlags.FHidden)][MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(19)][MethodImpl(MethodImplOptions.InternalCall)][TypeLibFunc(TypeLibFuncFlags.FHidden)][param: In] set; }
+        [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6002001c), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved6();
-        [DispId(0x6002001d), TypeLibFunc(0x40)]
+        [DispId(0x6002001d), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void reserved5();
         [DispId(0x6002001e)]
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         void reserved4();
         [DispId(0x6002001f)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void reserved3();
         [DispId(0x60020020)]
-        [TypeLibFunc(0x40)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         void reserved2();
         [MethodImpl(MethodImplOptions.InternalCall)]
-        [TypeLibFunc(0x40), DispId(0x60020021)]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden), DispId(0x60020021)]
         void reserved1();
     }
 }
